@@ -76,10 +76,10 @@ Public Class Form1
 
         Try
             If (My.Computer.FileSystem.DirectoryExists(selpath)) = True Then
-                dirnameslist.AddRange(selpath.Split("\"))
-                ' The last segment after splitting on "\" is taken as the folder name:
-                ' "C:\Users\me" gives "me". A drive root such as "D:\" ends with a separator, so
-                ' its last segment is empty.
+                dirnameslist.AddRange(selpath.Split(IO.Path.DirectorySeparatorChar))
+                ' The last segment after splitting on the directory separator is taken as the
+                ' folder name: "C:\Users\me" gives "me". A drive root such as "D:\" ends with a
+                ' separator, so its last segment is empty.
                 f = dirnameslist.Count - 1
                 selfoldername = dirnameslist(f)
                 filepathlist.AddRange(My.Computer.FileSystem.GetFiles(selpath))
@@ -87,7 +87,7 @@ Public Class Form1
 
                 Dim M As Integer
                 For M = 0 To filepathlist.Count - 1
-                    nameslist.AddRange(filepathlist(M).Split("\"))
+                    nameslist.AddRange(filepathlist(M).Split(IO.Path.DirectorySeparatorChar))
                     ' nameslist is not cleared between files, but AddRange appends at the end, so
                     ' the last element is always the final segment of the current path. For
                     ' "C:\data\a.txt" that is "a.txt".
@@ -101,7 +101,7 @@ Public Class Form1
 
                 Dim N As Integer
                 For N = 0 To folderpathlist.Count - 1
-                    nameslist.AddRange(folderpathlist(N).Split("\"))
+                    nameslist.AddRange(folderpathlist(N).Split(IO.Path.DirectorySeparatorChar))
                     k = nameslist.Count - 1
                     ' Same rule as for files: folderlist(N) matches folderpathlist(N).
                     folderlist.Add(nameslist(k))
@@ -302,7 +302,7 @@ Public Class Form1
             ' subfilepaths(i). subfoldernames follows the same rule.
             For z = 0 To subfilepaths.Count - 1
                 nameslist.Clear()
-                nameslist.AddRange(subfilepaths(z).Split("\"))
+                nameslist.AddRange(subfilepaths(z).Split(IO.Path.DirectorySeparatorChar))
                 y = nameslist.Count - 1
                 subfilenames.Add(nameslist(y))
 
@@ -310,7 +310,7 @@ Public Class Form1
             nameslist.Clear()
             For c = 0 To subfolderpaths.Count - 1
                 nameslist.Clear()
-                nameslist.AddRange(subfolderpaths(c).Split("\"))
+                nameslist.AddRange(subfolderpaths(c).Split(IO.Path.DirectorySeparatorChar))
                 y = nameslist.Count - 1
                 subfoldernames.Add(nameslist(y))
 

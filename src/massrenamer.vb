@@ -411,7 +411,7 @@ Public Class massrenamer
     End Sub
     ''' <summary>
     ''' Splits each name on "." and treats the last piece as the extension. For example,
-    ''' "report.v2.txt" gives i = 2, extension "txt" and base "report.v2". Only names with 1 to 10
+    ''' "report.v2.txt" gives i = 2, extension "txt" and base "report.v2". Only names with 0 to 10
     ''' dots get a base name added, so filenamewithoutext stays index-aligned with Form1.filelist
     ''' only when every listed name falls in that range.
     ''' </summary>
@@ -430,14 +430,14 @@ Public Class massrenamer
             For y = 0 To Form1.filelist.Count - 1
                 tempstring = ""
                 filenamearray.Clear()
-                ' Split always returns at least one piece, so i is 0 or more and the i < 0 branch
-                ' below never runs.
+                ' Split always returns at least one piece, so i is 0 for a name with no dot: the
+                ' whole name is then its base name, and it also stands in extlist.
                 filenamearray.AddRange(Form1.filelist(y).Split("."))
                 i = filenamearray.Count - 1
                 filetempext = filenamearray(i)
                 extlist.Add(filetempext)
 
-                If i < 0 Then
+                If i = 0 Then
                     filenamewithoutext.Add(filenamearray(i))
                 End If
                 If i = 1 Then
