@@ -109,13 +109,13 @@ Public Class Form1
 
                 Next
                 subfilessub()
+                ToolStripStatusLabel1.Text = "Files and Folders are loaded..."
             Else
                 MessageBox.Show("Folder does not exists")
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
-        ToolStripStatusLabel1.Text = "Files and Folders are loaded..."
     End Sub
     ''' <summary>
     ''' The status text is set before the tool form is closed. The other close methods below use the

@@ -124,7 +124,7 @@ Public Class massrenamer
                 ' RenameFile takes only the new name, not a path, so the file stays in its folder.
                 ' If one rename throws, the rest of the loop is skipped, and the renames already
                 ' done stay done.
-                My.Computer.FileSystem.RenameFile(renamefilepathlist(y), renamefilelist(y) & "." & renameextlist(y))
+                My.Computer.FileSystem.RenameFile(renamefilepathlist(y), renamefilelist(y) & If(renameextlist(y) = "", "", "." & renameextlist(y)))
 
             Next
             renamefilepathlist.Clear()
@@ -208,8 +208,13 @@ Public Class massrenamer
                     c = Form1.filelist(y)
                     ' The extension text is replaced wherever it appears in the full name, and
                     ' then the extension is put back. For example, "notes.txt" with "_v2" becomes
-                    ' "notes" & "_v2" & ".txt", which gives "notes_v2.txt".
-                    a = Replace(c, b, d, 1, -1, CompareMethod.Binary)
+                    ' "notes" & "_v2" & ".txt", which gives "notes_v2.txt". A name with no
+                    ' extension gets the text at its end.
+                    If b = "" Then
+                        a = c & d
+                    Else
+                        a = Replace(c, b, d, 1, -1, CompareMethod.Binary)
+                    End If
                     a = a & b
                     My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), a)
                 Next
@@ -261,7 +266,7 @@ Public Class massrenamer
             For x = 0 To Form1.filelist.Count - 1
                 If filenamewithoutext(x).Contains(b) Then
                     a = filenamewithoutext(x).Replace(b, "")
-                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), a & "." & extlist(x))
+                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), a & If(extlist(x) = "", "", "." & extlist(x)))
                 End If
             Next
         Catch ex As Exception
@@ -411,9 +416,8 @@ Public Class massrenamer
     End Sub
     ''' <summary>
     ''' Splits each name on "." and treats the last piece as the extension. For example,
-    ''' "report.v2.txt" gives i = 2, extension "txt" and base "report.v2". Only names with 0 to 10
-    ''' dots get a base name added, so filenamewithoutext stays index-aligned with Form1.filelist
-    ''' only when every listed name falls in that range.
+    ''' "report.v2.txt" gives i = 2, extension "txt" and base "report.v2". Every name gets one base
+    ''' name and one extension, so filenamewithoutext stays index-aligned with Form1.filelist.
     ''' </summary>
     Sub filenameseperator()
         Dim filetempext As String
@@ -431,10 +435,10 @@ Public Class massrenamer
                 tempstring = ""
                 filenamearray.Clear()
                 ' Split always returns at least one piece, so i is 0 for a name with no dot: the
-                ' whole name is then its base name, and it also stands in extlist.
+                ' whole name is then its base name, and its extension is empty.
                 filenamearray.AddRange(Form1.filelist(y).Split("."))
                 i = filenamearray.Count - 1
-                filetempext = filenamearray(i)
+                filetempext = If(i = 0, "", filenamearray(i))
                 extlist.Add(filetempext)
 
                 If i = 0 Then
@@ -469,6 +473,9 @@ Public Class massrenamer
                     filenamewithoutext.Add(tempstring)
                 ElseIf i = 10 Then
                     tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7) & "." & filenamearray(8) & "." & filenamearray(9)
+                    filenamewithoutext.Add(tempstring)
+                ElseIf i > 10 Then
+                    tempstring = String.Join(".", filenamearray.ToArray(), 0, i)
                     filenamewithoutext.Add(tempstring)
                 End If
             Next

@@ -87,6 +87,9 @@ Public Class savetofile
                 MessageBox.Show("Please select a file")
                 Return
             Else
+                ' A new name that already ends in the chosen format's extension is created here as
+                ' given, so that below and in the subs it counts as an existing file.
+                If savfile.EndsWith(If(csvflag, ".csv", ".txt"), StringComparison.OrdinalIgnoreCase) Then My.Computer.FileSystem.WriteAllText(savfile, "", False)
                 If csvflag = True Then
                     ' Whether savfile already exists decides the target: an existing path is
                     ' overwritten as given, otherwise ".csv" is appended. For example, a missing
@@ -115,8 +118,8 @@ Public Class savetofile
                 If filesav = True And foldersav = True And sizesav = True Then
                     filesizessub()
                     folderssub()
-                    ' The subs catch and report their own errors, so this message appears even
-                    ' after one of them failed.
+                    ' The subs hand their errors on to the Catch below, so this message appears
+                    ' only when all of them succeeded.
                     MessageBox.Show("File has been saved")
                 ElseIf filesav = True And foldersav = True And sizesav = False Then
                     filessub()
@@ -145,17 +148,17 @@ Public Class savetofile
         Try
 
             If csvflag = True Then
-                ' This repeats the existence check from Button2_Click. The header step created
-                ' savfile plus its extension, not savfile itself, so both checks pick the same
+                ' This repeats the existence check from Button2_Click. The header step left
+                ' either savfile or savfile plus its extension, so both checks pick the same
                 ' file.
                 If My.Computer.FileSystem.FileExists(savfile) Then
                     ' Each row is a separate append call, so the file is opened once per entry.
                     For i = 0 To Form1.filelist.Count - 1
-                        My.Computer.FileSystem.WriteAllText(savfile, Form1.filelist(i) + "," + "File" + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText(savfile, csvname(Form1.filelist(i)) + "," + "File" + vbCrLf, True)
                     Next
                 Else
                     For i = 0 To Form1.filelist.Count - 1
-                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), Form1.filelist(i) + "," + "File" + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), csvname(Form1.filelist(i)) + "," + "File" + vbCrLf, True)
                     Next
                 End If
             Else
@@ -170,7 +173,7 @@ Public Class savetofile
                 End If
             End If
         Catch Ex As Exception
-            MessageBox.Show("Error Opening File")
+            Throw
         End Try
     End Sub
 
@@ -183,11 +186,11 @@ Public Class savetofile
                         ' filelist and filepathlist are indexed together, so they must hold the
                         ' same entries in the same order. The size is read from disk at save time.
                         ' A row looks like "a.txt,File,1024 bytes   ".
-                        My.Computer.FileSystem.WriteAllText(savfile, Form1.filelist(H) + "," + "File" + "," & My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(H)).Length & " bytes" + "   " + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText(savfile, csvname(Form1.filelist(H)) + "," + "File" + "," & My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(H)).Length & " bytes" + "   " + vbCrLf, True)
                     Next
                 Else
                     For H = 0 To Form1.filelist.Count - 1
-                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), Form1.filelist(H) + "," + "File" + "," & My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(H)).Length & " bytes" + "   " + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), csvname(Form1.filelist(H)) + "," + "File" + "," & My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(H)).Length & " bytes" + "   " + vbCrLf, True)
                     Next
                 End If
             Else
@@ -202,7 +205,7 @@ Public Class savetofile
                 End If
             End If
         Catch Ex As Exception
-            MessageBox.Show("Error Opening File")
+            Throw
         End Try
     End Sub
 
@@ -225,19 +228,26 @@ Public Class savetofile
             Else
                 If My.Computer.FileSystem.FileExists(savfile) Then
                     For j = 0 To Form1.folderlist.Count - 1
-                        My.Computer.FileSystem.WriteAllText(savfile, Form1.folderlist(j) + "," + "Folder" + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText(savfile, csvname(Form1.folderlist(j)) + "," + "Folder" + vbCrLf, True)
                     Next
                 Else
                     For j = 0 To Form1.folderlist.Count - 1
-                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), Form1.folderlist(j) + "," + "Folder" + vbCrLf, True)
+                        My.Computer.FileSystem.WriteAllText((savfile + ".csv"), csvname(Form1.folderlist(j)) + "," + "Folder" + vbCrLf, True)
                     Next
                 End If
             End If
         Catch Ex As Exception
-            MessageBox.Show("Error Opening File")
+            Throw
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A CSV field that holds a comma or a quote is put in quotes, with its quotes doubled.
+    ''' </summary>
+    Function csvname(ByVal name As String) As String
+        If name.Contains(",") Or name.Contains("""") Then Return """" + name.Replace("""", """""") + """"
+        Return name
+    End Function
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Form1.savetofileclose()

@@ -54,7 +54,7 @@ Public Class MassRenamerTests
 
     <Fact>
     Public Sub RulesRenameBothFilesAndFolders()
-        Dim root As String = MakeTree("notes_old.txt", "old_dir/")
+        Dim root As String = MakeTree("notes_old.txt", "Makefile", "old_dir/")
         Dim messages = Rename(root, Sub(r)
                                         r.RadioButton3.Checked = True
                                         r.CheckBox1.Checked = True
@@ -65,7 +65,7 @@ Public Class MassRenamerTests
                                         r.ComboBox1.SelectedIndex = 1
                                     End Sub)
         Assert.Empty(messages)
-        Assert.Equal(New String() {"new_dir_v2", "notes_new_v2.txt"}, Names(root))
+        Assert.Equal(New String() {"Makefile_v2", "new_dir_v2", "notes_new_v2.txt"}, Names(root))
     End Sub
 
     <Fact>
@@ -81,14 +81,14 @@ Public Class MassRenamerTests
     End Sub
 
     <Fact>
-    Public Sub AFileNameWithoutADotKeepsTheOthersInLine()
-        Dim root As String = MakeTree("README", "a_old.txt", "b_old.txt", "c_old.txt")
+    Public Sub NamesWithNoDotOrManyDotsKeepTheOthersInLine()
+        Dim root As String = MakeTree("README", "NOTES_old", "v.1.2.3.4.5.6.7.8.9.10_old.txt", "a_old.txt", "b_old.txt", "c_old.txt")
         Dim messages = Rename(root, Sub(r)
                                         r.CheckBox4.Checked = True
                                         r.TextBox6.Text = "_old"
                                     End Sub)
         Assert.Equal(New String() {"Task 4 Completed"}, messages)
-        Assert.Equal(New String() {"README", "a.txt", "b.txt", "c.txt"}, Names(root))
+        Assert.Equal(New String() {"NOTES", "README", "a.txt", "b.txt", "c.txt", "v.1.2.3.4.5.6.7.8.9.10.txt"}, Names(root))
     End Sub
 
 End Class

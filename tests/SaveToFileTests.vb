@@ -39,6 +39,20 @@ Public Class SaveToFileTests
     End Sub
 
     <Fact>
+    Public Sub ANewTargetThatEndsInItsExtensionIsWrittenAsChosen()
+        Dim root As String = MakeTree("a.txt", "sub/")
+        Dim target As String = Path.Combine(Path.GetDirectoryName(root), "list.csv")
+        OnThread(Sub()
+                     Dim save = OpenOn(root, target)
+                     save.CheckBox1.Checked = True
+                     save.CheckBox2.Checked = True
+                     Assert.Equal(New String() {"File has been saved"}, Click(save.Button2))
+                 End Sub)
+        Assert.Equal("Name,Type," & vbCrLf & "a.txt,File" & vbCrLf & "sub,Folder" & vbCrLf, File.ReadAllText(target))
+        Assert.False(File.Exists(target & ".csv"))
+    End Sub
+
+    <Fact>
     Public Sub AnExistingTargetIsEmptiedAndWrittenAgain()
         Dim root As String = MakeTree("a.txt", "sub/")
         Dim target As String = Path.Combine(Path.GetDirectoryName(root), "list.csv")
