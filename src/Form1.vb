@@ -139,12 +139,12 @@ Public Class Form1
         Dim nameslist As New System.Collections.Generic.List(Of String)
         Dim templistone As New System.Collections.Generic.List(Of String)
         Dim templisttwo As New System.Collections.Generic.List(Of String)
-        Dim templistyhree As New System.Collections.Generic.List(Of String)
+        Dim templistthree As New System.Collections.Generic.List(Of String)
         Dim templistfour As New System.Collections.Generic.List(Of String)
         Dim templistfive As New System.Collections.Generic.List(Of String)
         Dim templistsix As New System.Collections.Generic.List(Of String)
         Dim templistseven As New System.Collections.Generic.List(Of String)
-        Dim templisteigth As New System.Collections.Generic.List(Of String)
+        Dim templisteight As New System.Collections.Generic.List(Of String)
         Dim templistnine As New System.Collections.Generic.List(Of String)
         Dim templistten As New System.Collections.Generic.List(Of String)
         Dim templisteleven As New System.Collections.Generic.List(Of String)
@@ -166,12 +166,12 @@ Public Class Form1
         nameslist.Clear()
         templistone.Clear()
         templisttwo.Clear()
-        templistyhree.Clear()
+        templistthree.Clear()
         templistfour.Clear()
         templistfive.Clear()
         templistsix.Clear()
         templistseven.Clear()
-        templisteigth.Clear()
+        templisteight.Clear()
         templistnine.Clear()
         templistten.Clear()
         templisteleven.Clear()
@@ -185,11 +185,11 @@ Public Class Form1
                 templisttwo.AddRange(My.Computer.FileSystem.GetDirectories(templistone(p)))
             Next
             For o = 0 To templisttwo.Count - 1
-                templistyhree.AddRange(My.Computer.FileSystem.GetDirectories(templisttwo(o)))
+                templistthree.AddRange(My.Computer.FileSystem.GetDirectories(templisttwo(o)))
             Next
 
-            For r = 0 To templistyhree.Count - 1
-                templistfour.AddRange(My.Computer.FileSystem.GetDirectories(templistyhree(r)))
+            For r = 0 To templistthree.Count - 1
+                templistfour.AddRange(My.Computer.FileSystem.GetDirectories(templistthree(r)))
             Next
 
             For y = 0 To templistfour.Count - 1
@@ -203,11 +203,11 @@ Public Class Form1
             Next
 
             For v = 0 To templistseven.Count - 1
-                templisteigth.AddRange(My.Computer.FileSystem.GetDirectories(templistseven(v)))
+                templisteight.AddRange(My.Computer.FileSystem.GetDirectories(templistseven(v)))
             Next
 
-            For w = 0 To templisteigth.Count - 1
-                templistnine.AddRange(My.Computer.FileSystem.GetDirectories(templisteigth(w)))
+            For w = 0 To templisteight.Count - 1
+                templistnine.AddRange(My.Computer.FileSystem.GetDirectories(templisteight(w)))
             Next
 
             For n = 0 To templistnine.Count - 1
@@ -241,10 +241,10 @@ Public Class Form1
                 subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templisttwo(x)))
 
             Next
-            For b = 0 To templistyhree.Count - 1
+            For b = 0 To templistthree.Count - 1
 
-                subfilepaths.AddRange(My.Computer.FileSystem.GetFiles(templistyhree(b)))
-                subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templistyhree(b)))
+                subfilepaths.AddRange(My.Computer.FileSystem.GetFiles(templistthree(b)))
+                subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templistthree(b)))
 
             Next
 
@@ -272,10 +272,10 @@ Public Class Form1
                 subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templistseven(y)))
 
             Next
-            For v = 0 To templisteigth.Count - 1
+            For v = 0 To templisteight.Count - 1
 
-                subfilepaths.AddRange(My.Computer.FileSystem.GetFiles(templisteigth(v)))
-                subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templisteigth(v)))
+                subfilepaths.AddRange(My.Computer.FileSystem.GetFiles(templisteight(v)))
+                subfolderpaths.AddRange(My.Computer.FileSystem.GetDirectories(templisteight(v)))
 
             Next
             For w = 0 To templistnine.Count - 1
