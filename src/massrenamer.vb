@@ -105,22 +105,22 @@ Public Class massrenamer
         Dim renamefilepathlist As New List(Of String)
         Dim renamefilelist As New List(Of String)
         Dim renameextlist As New List(Of String)
-        Dim a As String
-        Dim b As String
+        Dim findtext As String
+        Dim replacetext As String
         Dim x As Integer
         Dim y As Integer
-        a = TextBox1.Text
-        b = TextBox2.Text
+        findtext = TextBox1.Text
+        replacetext = TextBox2.Text
         Try
             For x = 0 To filenamewithoutext.Count - 1
-                If filenamewithoutext(x).Contains(a) = True Then
+                If filenamewithoutext(x).Contains(findtext) = True Then
                     renamefilelist.Add(filenamewithoutext(x))
                     renamefilepathlist.Add(Form1.filepathlist(x))
                     renameextlist.Add(extlist(x))
                 End If
             Next
             For y = 0 To renamefilelist.Count - 1
-                renamefilelist(y) = Replace(renamefilelist(y), a, b, 1, -1, CompareMethod.Binary)
+                renamefilelist(y) = Replace(renamefilelist(y), findtext, replacetext, 1, -1, CompareMethod.Binary)
                 ' RenameFile takes only the new name, not a path, so the file stays in its folder.
                 ' If one rename throws, the rest of the loop is skipped, and the renames already
                 ' done stay done.
@@ -141,19 +141,19 @@ Public Class massrenamer
         Dim i As Integer
         Dim x As Integer
 
-        Dim a As String
-        Dim b As String
+        Dim findtext As String
+        Dim replacetext As String
         Try
-            a = TextBox1.Text
-            b = TextBox2.Text
+            findtext = TextBox1.Text
+            replacetext = TextBox2.Text
             For i = 0 To Form1.folderlist.Count - 1
-                If Form1.folderlist(i).Contains(a) Then
+                If Form1.folderlist(i).Contains(findtext) Then
                     renamefolderlist.Add(Form1.folderlist(i))
                     renamefolderpathlist.Add(Form1.folderpathlist(i))
                 End If
             Next
             For x = 0 To renamefolderlist.Count - 1
-                renamefolderlist(x) = Replace(renamefolderlist(x), a, b, 1, -1, CompareMethod.Binary)
+                renamefolderlist(x) = Replace(renamefolderlist(x), findtext, replacetext, 1, -1, CompareMethod.Binary)
                 My.Computer.FileSystem.RenameDirectory(renamefolderpathlist(x), renamefolderlist(x))
             Next
             renamefolderpathlist.Clear()
@@ -168,17 +168,17 @@ Public Class massrenamer
     ''' matches every file. The base name is kept and only the extension is replaced.
     ''' </summary>
     Sub renamefiles2()
-        Dim a, b, c As String
+        Dim a, newext, findext As String
         Dim y As Integer
         Try
-            c = TextBox3.Text
-            b = TextBox4.Text
+            findext = TextBox3.Text
+            newext = TextBox4.Text
 
             For y = 0 To filenamewithoutext.Count - 1
                 a = extlist(y)
-                If extlist(y).Contains(c) Then
+                If extlist(y).Contains(findext) Then
 
-                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), filenamewithoutext(y) & "." & b)
+                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), filenamewithoutext(y) & "." & newext)
                 End If
             Next
         Catch ex As Exception
@@ -186,37 +186,37 @@ Public Class massrenamer
         End Try
     End Sub
     Sub renamefiles3()
-        Dim a, b, c As String
-        Dim d As String
+        Dim newname, ext, filename As String
+        Dim addtext As String
         Dim x, y As Integer
 
-        d = TextBox5.Text
+        addtext = TextBox5.Text
 
         Try
             ' Exit Try stops the "Ending" branch from also running on names that were just
             ' renamed.
             If combosel = 1 Then
                 For x = 0 To Form1.filepathlist.Count - 1
-                    a = d & (Form1.filelist(x))
-                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), a)
+                    newname = addtext & (Form1.filelist(x))
+                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), newname)
                 Next
                 Exit Try
             End If
             If combosel = 2 Then
                 For y = 0 To Form1.filepathlist.Count - 1
-                    b = My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(y)).Extension
-                    c = Form1.filelist(y)
+                    ext = My.Computer.FileSystem.GetFileInfo(Form1.filepathlist(y)).Extension
+                    filename = Form1.filelist(y)
                     ' The extension text is replaced wherever it appears in the full name, and
                     ' then the extension is put back. For example, "notes.txt" with "_v2" becomes
                     ' "notes" & "_v2" & ".txt", which gives "notes_v2.txt". A name with no
                     ' extension gets the text at its end.
-                    If b = "" Then
-                        a = c & d
+                    If ext = "" Then
+                        newname = filename & addtext
                     Else
-                        a = Replace(c, b, d, 1, -1, CompareMethod.Binary)
+                        newname = Replace(filename, ext, addtext, 1, -1, CompareMethod.Binary)
                     End If
-                    a = a & b
-                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), a)
+                    newname = newname & ext
+                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), newname)
                 Next
             End If
         Catch ex As Exception
@@ -227,24 +227,24 @@ Public Class massrenamer
     ''' Folder names have no extension, so the text is simply put before or after the whole name.
     ''' </summary>
     Sub renamefolders3()
-        Dim a As String
-        Dim b As String
+        Dim newname As String
+        Dim addtext As String
         Dim x As Integer
         Dim y As Integer
 
-        b = TextBox5.Text
+        addtext = TextBox5.Text
         Try
             If combosel = 1 Then
                 For x = 0 To Form1.folderpathlist.Count - 1
-                    a = b & Form1.folderlist(x)
-                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(x), a)
+                    newname = addtext & Form1.folderlist(x)
+                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(x), newname)
                 Next
                 Exit Try
             End If
             If combosel = 2 Then
                 For y = 0 To Form1.folderpathlist.Count - 1
-                    a = Form1.folderlist(y) & b
-                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(y), a)
+                    newname = Form1.folderlist(y) & addtext
+                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(y), newname)
                 Next
             End If
         Catch ex As Exception
@@ -258,15 +258,15 @@ Public Class massrenamer
     ''' Replace throw ArgumentException, so the message is shown and nothing is renamed.
     ''' </summary>
     Sub renamefiles4()
-        Dim a, b As String
+        Dim newname, removetext As String
         Dim x As Integer
 
         Try
-            b = TextBox6.Text
+            removetext = TextBox6.Text
             For x = 0 To Form1.filelist.Count - 1
-                If filenamewithoutext(x).Contains(b) Then
-                    a = filenamewithoutext(x).Replace(b, "")
-                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), a & If(extlist(x) = "", "", "." & extlist(x)))
+                If filenamewithoutext(x).Contains(removetext) Then
+                    newname = filenamewithoutext(x).Replace(removetext, "")
+                    My.Computer.FileSystem.RenameFile(Form1.filepathlist(x), newname & If(extlist(x) = "", "", "." & extlist(x)))
                 End If
             Next
         Catch ex As Exception
@@ -277,16 +277,16 @@ Public Class massrenamer
     ''' The rules are the same as in renamefiles4, including the exception on an empty box.
     ''' </summary>
     Sub renamefolders4()
-        Dim a As String
+        Dim newname As String
         Dim x As Integer
 
-        Dim b As String
-        b = TextBox6.Text
+        Dim removetext As String
+        removetext = TextBox6.Text
         Try
             For x = 0 To Form1.folderlist.Count - 1
-                If Form1.folderlist(x).Contains(b) Then
-                    a = Form1.folderlist(x).Replace(b, "")
-                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(x), a)
+                If Form1.folderlist(x).Contains(removetext) Then
+                    newname = Form1.folderlist(x).Replace(removetext, "")
+                    My.Computer.FileSystem.RenameDirectory(Form1.folderpathlist(x), newname)
                 End If
             Next
         Catch ex As Exception

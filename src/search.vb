@@ -5,15 +5,15 @@ Public Class search
     ''' massrenamer, with its type and path.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim a As String
-        a = TextBox1.Text
-        If a = Nothing Then
+        Dim searchtext As String
+        searchtext = TextBox1.Text
+        If searchtext = Nothing Then
             MessageBox.Show("Please Enter a string to search")
             Return
         End If
         searchresult.ListView1.Items.Clear()
-        addresults(Form1.subfilenames, Form1.subfilepaths, "File", a)
-        addresults(Form1.subfoldernames, Form1.subfolderpaths, "Folder", a)
+        addresults(Form1.subfilenames, Form1.subfilepaths, "File", searchtext)
+        addresults(Form1.subfoldernames, Form1.subfolderpaths, "Folder", searchtext)
         searchresult.Label1.Text = searchresult.ListView1.Items.Count & " found in " & Form1.selfoldername
         searchresult.Show()
     End Sub
@@ -21,10 +21,10 @@ Public Class search
     ''' <summary>
     ''' names(i) and paths(i) belong to the same entry, as Form1.subfilessub fills them.
     ''' </summary>
-    Private Sub addresults(ByVal names As List(Of String), ByVal paths As List(Of String), ByVal type As String, ByVal a As String)
+    Private Sub addresults(ByVal names As List(Of String), ByVal paths As List(Of String), ByVal type As String, ByVal searchtext As String)
         Dim i As Integer
         For i = 0 To names.Count - 1
-            If names(i).Contains(a) Then
+            If names(i).Contains(searchtext) Then
                 searchresult.ListView1.Items().Add(names(i)).SubItems().AddRange(New String() {type, paths(i)})
             End If
         Next
