@@ -168,14 +168,13 @@ Public Class massrenamer
     ''' matches every file. The base name is kept and only the extension is replaced.
     ''' </summary>
     Sub renamefiles2()
-        Dim a, newext, findext As String
+        Dim newext, findext As String
         Dim y As Integer
         Try
             findext = TextBox3.Text
             newext = TextBox4.Text
 
             For y = 0 To filenamewithoutext.Count - 1
-                a = extlist(y)
                 If extlist(y).Contains(findext) Then
 
                     My.Computer.FileSystem.RenameFile(Form1.filepathlist(y), filenamewithoutext(y) & "." & newext)
@@ -420,9 +419,7 @@ Public Class massrenamer
     ''' name and one extension, so filenamewithoutext stays index-aligned with Form1.filelist.
     ''' </summary>
     Sub filenameseperator()
-        Dim filetempext As String
         Dim i As Integer
-        Dim tempstring As String
         Dim filenamearray As New List(Of String)
         Dim y As Integer
         Try
@@ -432,51 +429,38 @@ Public Class massrenamer
             filenamewithoutext.Clear()
             extlist.Clear()
             For y = 0 To Form1.filelist.Count - 1
-                tempstring = ""
                 filenamearray.Clear()
                 ' Split always returns at least one piece, so i is 0 for a name with no dot: the
                 ' whole name is then its base name, and its extension is empty.
                 filenamearray.AddRange(Form1.filelist(y).Split("."))
                 i = filenamearray.Count - 1
-                filetempext = If(i = 0, "", filenamearray(i))
-                extlist.Add(filetempext)
+                extlist.Add(If(i = 0, "", filenamearray(i)))
 
                 If i = 0 Then
                     filenamewithoutext.Add(filenamearray(i))
                 End If
                 If i = 1 Then
-                    tempstring = filenamearray(0)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0))
                 ElseIf i = 2 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1))
                 ElseIf i = 3 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2))
                 ElseIf i = 4 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3))
                 ElseIf i = 5 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4))
                 ElseIf i = 6 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5))
                 ElseIf i = 7 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6))
                 ElseIf i = 8 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7))
                 ElseIf i = 9 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7) & "." & filenamearray(8)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7) & "." & filenamearray(8))
                 ElseIf i = 10 Then
-                    tempstring = filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7) & "." & filenamearray(8) & "." & filenamearray(9)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(filenamearray(0) & "." & filenamearray(1) & "." & filenamearray(2) & "." & filenamearray(3) & "." & filenamearray(4) & "." & filenamearray(5) & "." & filenamearray(6) & "." & filenamearray(7) & "." & filenamearray(8) & "." & filenamearray(9))
                 ElseIf i > 10 Then
-                    tempstring = String.Join(".", filenamearray.ToArray(), 0, i)
-                    filenamewithoutext.Add(tempstring)
+                    filenamewithoutext.Add(String.Join(".", filenamearray.ToArray(), 0, i))
                 End If
             Next
         Catch ex As Exception
